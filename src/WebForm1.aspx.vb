@@ -100,7 +100,7 @@ Partial Public Class WebForm1
 
         ' A second registration under the same key is ignored, so the script appears once per
         ' page.
-        Me.Page.RegisterClientScriptBlock("abcdefghijk", customToolRenderer)
+        Me.Page.RegisterClientScriptBlock("customToolRenderer", customToolRenderer)
     End Sub
 
 End Class
